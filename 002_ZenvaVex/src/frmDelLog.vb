@@ -95,12 +95,11 @@ Public Class frmDelLog
 
         dtsValue = ErrProc.gfnc_odsGetData(mfnc_sqlGetData, False)
 
-        ' With no rows, the arrays keep their single empty slot and m_intValueCNT stays 0.
+        ' m_intValueCNT holds the highest array index, not the row count. Three rows give 2,
+        ' and the arrays get bounds 0 to 2. No rows give -1, so the first entry added goes to
+        ' slot 0.
+        m_intValueCNT = dtsValue.Tables(0).Rows.Count - 1
         If dtsValue.Tables(0).Rows.Count > 0 Then
-            ' m_intValueCNT holds the highest array index, not the row count. Three rows give 2,
-            ' and the arrays get bounds 0 to 2.
-            m_intValueCNT = dtsValue.Tables(0).Rows.Count - 1
-
             ReDim m_strPath(CInt(m_intValueCNT))
             ReDim m_strValue(CInt(m_intValueCNT))
             ReDim m_strUnit(CInt(m_intValueCNT))
@@ -304,18 +303,20 @@ Public Class frmDelLog
 
         Dim intTopBase As Integer
         Dim colColor As Color
+        Dim intIndex As Integer
 
         ' Every handled label name ends in a two-digit row number, so lblWild07 gives 7. A name
         ' without that suffix makes CInt throw.
         strName = sender.name
         strIndex = Mid(strName, 1, strName.Length - 2)
-        m_intIndex = CInt(Mid(strName, strName.Length - 1, 2))
+        intIndex = CInt(Mid(strName, strName.Length - 1, 2))
 
-        ' Clicks on empty rows past the last entry are ignored. With 5 entries (m_intValueCNT =
-        ' 4), a click on row 6 returns here.
-        If m_intValueCNT < m_intIndex + VScrollBar1.Value Then
+        ' Clicks on empty rows past the last entry are ignored, and the selection stays. With 5
+        ' entries (m_intValueCNT = 4), a click on row 6 returns here.
+        If m_intValueCNT < intIndex + VScrollBar1.Value Then
             Return
         End If
+        m_intIndex = intIndex
 
         intTopBase = lblPath00.Top + (m_intIndex * 16) - 1
 
@@ -926,6 +927,16 @@ Public Class frmDelLog
         ' m_intValueCNT, the old last row. Example: with m_intValueCNT = 4 and row 1 deleted, the
         ' loop runs 1 to 3 and leaves intIndex = 4.
         Select Case intIndex
+            Case 0
+                ' The only entry goes, so the editor controls on row 0 are emptied too. Slot 0
+                ' still exists here for their change handlers.
+                txtValue.Text = ""
+                ddlUnit.SelectedIndex = -1
+                txtWild.Text = ""
+                lblPath00.Text = ""
+                lblValue00.Text = ""
+                lblUnit00.Text = ""
+                lblWild00.Text = ""
             Case 1
                 lblPath01.Text = ""
                 lblValue01.Text = ""
@@ -1015,6 +1026,11 @@ Public Class frmDelLog
 
         msub_setList()
         msub_setAddStyle()
+
+        ' After the only entry is deleted the list is empty, and no row is left to select.
+        If m_intValueCNT < 0 Then
+            Return
+        End If
 
         intTopBase = lblPath00.Top + (m_intIndex * 16) - 1
 
