@@ -205,6 +205,7 @@ Public Class EditorTests
     <Fact>
     Public Sub AddOnAnEmptyListFillsRowZeroAndSavesJustThatRow()
         Using f = Open()
+            CType(Ctl(f, "ddlUnit"), ComboBox).SelectedIndex = 0
             AddEntry(f, TestDir, "3", 2, "*.log")
 
             Assert.Equal({"3|日|*.log|" & TestDir, "|||"}, {Row(f, 0), Row(f, 1)})
@@ -221,6 +222,20 @@ Public Class EditorTests
 
             Assert.Equal("|||", Row(f, 0))
             Assert.Equal("", Ctl(f, "txtValue").Text)
+
+            ' The row editor stays on the empty row 0: its edits, its "..." and 削除 store and ask nothing.
+            Ctl(f, "txtValue").Text = "3"
+            CType(Ctl(f, "ddlUnit"), ComboBox).SelectedIndex = 2
+            Ctl(f, "txtWild").Text = "*.log"
+            Using folder As New Answers("Cancel")
+                CType(Ctl(f, "cmdFolderBrowser"), Button).PerformClick()
+                Assert.Empty(folder.Seen)
+            End Using
+            Using again As New Answers("No")
+                Menu(f, "削除DToolStripMenuItem")
+                Assert.Empty(again.Seen)
+            End Using
+            Assert.Equal("|||", Row(f, 0))
             Menu(f, "登録EToolStripMenuItem")
         End Using
         Assert.Empty(Saved())

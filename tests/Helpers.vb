@@ -107,6 +107,7 @@ Module Helpers
     ''' showed: a message box's text, else the dialog's title.
     ''' </summary>
     Public Class Answers
+        Implements IDisposable
         Public ReadOnly Seen As New List(Of String)
         Private ReadOnly mButtons As Queue(Of String)
         Private WithEvents mTimer As New Timer With {.Interval = 100}
@@ -128,6 +129,11 @@ Module Helpers
             If mButtons.Count = 0 Then
                 mTimer.Stop()
             End If
+        End Sub
+
+        ''' <summary>Stops answering, where no dialog should have opened.</summary>
+        Public Sub Dispose() Implements IDisposable.Dispose
+            mTimer.Stop()
         End Sub
     End Class
 End Module

@@ -398,6 +398,11 @@ Public Class frmDelLog
     Private Sub cmdFolderBrowser_Click(sender As Object, e As EventArgs) Handles cmdFolderBrowser.Click
         Dim strLogPath As String
 
+        ' With no entry in the list there is no row to write to.
+        If m_intValueCNT < 0 Then
+            Return
+        End If
+
         If FolderBrowserDialog1.ShowDialog() = DialogResult.OK Then
             strLogPath = FolderBrowserDialog1.SelectedPath.ToString()
             ' A blank selection leaves the stored path as it was.
@@ -467,6 +472,11 @@ Public Class frmDelLog
     Private Sub txtValue_TextChanged(sender As Object, e As EventArgs) Handles txtValue.TextChanged
         Dim strValue As String = txtValue.Text.Trim()
 
+        ' With no entry in the list there is no row to write to.
+        If m_intValueCNT < 0 Then
+            Return
+        End If
+
         ' This keeps the array's upper bound equal to m_intValueCNT before the write. It changes
         ' nothing when the size already matches.
         ReDim Preserve m_strValue(CInt(m_intValueCNT))
@@ -531,6 +541,11 @@ Public Class frmDelLog
     Private Sub txtWild_TextChanged(sender As Object, e As EventArgs) Handles txtWild.TextChanged
         Dim strValue As String = txtWild.Text.Trim()
 
+        ' With no entry in the list there is no row to write to.
+        If m_intValueCNT < 0 Then
+            Return
+        End If
+
         ' This keeps the pattern array's upper bound equal to m_intValueCNT before the write.
         ReDim Preserve m_strWild(CInt(m_intValueCNT))
 
@@ -581,6 +596,11 @@ Public Class frmDelLog
 
         ' ddlUnit is a DropDownList, so the text is always one of the six units or empty.
         Dim strValue As String = ddlUnit.Text.Trim()
+
+        ' With no entry in the list there is no row to write to.
+        If m_intValueCNT < 0 Then
+            Return
+        End If
 
         ' This keeps the unit array's upper bound equal to m_intValueCNT before the write.
         ReDim Preserve m_strUnit(CInt(m_intValueCNT))
@@ -906,6 +926,11 @@ Public Class frmDelLog
         Dim colColor As Color
 
         Dim strError As String = ""
+
+        ' With no entry in the list there is nothing to delete.
+        If m_intValueCNT < 0 Then
+            Return
+        End If
 
         strError = "指定したデータを削除します。" & vbCrLf
         strError = strError & "よろしいですか？"
