@@ -112,7 +112,7 @@ Public Class BatchTests
     End Sub
 
     <Fact>
-    Public Sub AnyOtherSingleLockStopsTheRunButTwoRowsDoNot()
+    Public Sub AnyOtherLockStopsTheRunAndSoDoTwoRows()
         Dim oldLog = OldFile(Path.Combine(mDir, "logs"), "old.log", Now.AddDays(-10))
         AddRow("logs", "3", "2", "*.log")
         Exec(mDb, "INSERT INTO ACTIVEFLG VALUES (@p0)", "ログ削除設定 Ver.1.0.0")
@@ -123,10 +123,23 @@ Public Class BatchTests
         Assert.Contains(vbCrLf & " 他の作業中につき処理中断" & vbCrLf, ErrorLog(mDir))
         Assert.Equal({"ログ削除設定 Ver.1.0.0"}, Rows(mDb, "SELECT * FROM ACTIVEFLG"))
 
-        Exec(mDb, "INSERT INTO ACTIVEFLG VALUES (@p0)", "other")
+        Exec(mDb, "INSERT INTO ACTIVEFLG VALUES (@p0)", "ログ削除処理")
         RunBatch(mDir)
 
-        Assert.False(File.Exists(oldLog))
-        Assert.Equal({"other", "ログ削除設定 Ver.1.0.0"}, Rows(mDb, "SELECT * FROM ACTIVEFLG ORDER BY 1"))
+        Assert.True(File.Exists(oldLog))
+        Assert.Contains(vbCrLf & " 他の作業中につき処理中断" & vbCrLf, ErrorLog(mDir).Split("■"c)(2))
+        Assert.Equal({"ログ削除設定 Ver.1.0.0", "ログ削除処理"}, Rows(mDb, "SELECT * FROM ACTIVEFLG"))
+    End Sub
+
+    <Fact>
+    Public Sub ALockTableThatCannotBeReadIsLoggedAndStopsTheRun()
+        Dim oldLog = OldFile(Path.Combine(mDir, "logs"), "old.log", Now.AddDays(-10))
+        AddRow("logs", "3", "2", "*.log")
+        Exec(mDb, "DROP TABLE ACTIVEFLG")
+
+        RunBatch(mDir)
+
+        Assert.True(File.Exists(oldLog))
+        Assert.Equal(1, ErrorLog(mDir).Split("■"c).Length - 1)
     End Sub
 End Class

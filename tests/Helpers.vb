@@ -68,10 +68,14 @@ Module Helpers
         Return dir
     End Function
 
-    ''' <summary>Runs the batch in its folder, as `MONO_IOMAP=all mono delLogC.exe` does.</summary>
+    ''' <summary>
+    ''' Runs the batch in its folder, as `MONO_IOMAP=all mono delLogC.exe` does from a scheduler: with no
+    ''' display, where a message box throws instead of waiting for an answer.
+    ''' </summary>
     Public Sub RunBatch(dir As String)
         Dim psi As New ProcessStartInfo("mono", "delLogC.exe") With {.WorkingDirectory = dir, .UseShellExecute = False}
         psi.EnvironmentVariables("MONO_IOMAP") = "all"
+        psi.EnvironmentVariables.Remove("DISPLAY")
         Using p = Process.Start(psi)
             Assert.True(p.WaitForExit(60000), "delLogC.exe did not end")
         End Using

@@ -9,8 +9,8 @@ Module Module1
   Public g_strDBN As String
 
   ''' <summary>
-  ''' ACTIVEFLG is used as a run lock: any single row means a job is running. This program inserts
-  ''' its own name before deleting files and removes it at the end.
+  ''' ACTIVEFLG is used as a run lock: any row means a job is running. This program inserts its own
+  ''' name before deleting files and removes it at the end.
   ''' </summary>
   Sub Main()
     Dim ods As System.Data.DataSet      'データバインドオブジェクト'
@@ -21,6 +21,7 @@ Module Module1
     Dim strWild As String = ""    'ワイルドカード'
     Dim clsSQLite As New clsGetDataSQLite             'SQLite動作DLL'
     Dim clsLog As New clsPutLog               'ログファイルオブジェクト'
+    Dim blnSuccess As Boolean     'ロック行登録成否'
 
     '----------------------------------------------------'
     'エラーログ生成'
@@ -34,11 +35,11 @@ Module Module1
       'アクティブフラグのS+E'
       ods = clsSQLite.gfnc_odsGetData("SELECT PROGRAMNAME FROM ACTIVEFLG")
       Try
-        ' Only exactly one row counts as busy; zero rows or several rows both go on to the insert.
-        If ods.Tables(0).Rows.Count = 1 Then
+        ' Any row counts as busy; only an empty table goes on to the insert.
+        If ods.Tables(0).Rows.Count >= 1 Then
           Dim strPGNAME As String = ods.Tables(0).Rows(0).Item(0).ToString.Trim
-          ' A row holding this program's name is logged as a duplicate start, and any other name
-          ' as another job at work; both cases stop the run.
+          ' A first row holding this program's name is logged as a duplicate start, and any other
+          ' name as another job at work; both cases stop the run.
           If strPGNAME = mcst_strProgramName Then
             strErrLOG = strErrLOG & "■ " & Format(Now, "yyyy/MM/dd HH:mm:ss") & " =================================" & ControlChars.NewLine
             strErrLOG = strErrLOG & " 重複起動につき処理中断" & ControlChars.NewLine & ControlChars.NewLine
@@ -53,19 +54,24 @@ Module Module1
           ' Leaving here skips the DELETE at the end, so the other job's lock row stays in place.
           Exit Sub
         Else
-          clsSQLite.gsub_repSQLite("INSERT INTO ACTIVEFLG VALUES ('" & mcst_strProgramName & "')")
+          clsSQLite.gsub_repSQLite("INSERT INTO ACTIVEFLG VALUES ('" & mcst_strProgramName & "')", blnSuccess)
+          ' A failed insert has been shown already; without the lock row nothing is deleted.
+          If Not blnSuccess Then
+            Exit Sub
+          End If
         End If
       Catch ex As Exception
-        ' An error here is logged but does not stop the run, so deletion goes ahead without the
-        ' lock row having been inserted.
+        ' An error here is logged and stops the run, as the lock row has not been inserted.
         strErrLOG = strErrLOG & "■ " & Format(Now, "yyyy/MM/dd HH:mm:ss") & " =================================" & ControlChars.NewLine
         strErrLOG = strErrLOG & ex.Message.ToString & ControlChars.NewLine & ControlChars.NewLine
         clsLog.gsub_addLog(".\delLogC_Error.log", strErrLOG, "shift-jis")
+        Exit Sub
       End Try
     Catch ex As Exception
       strErrLOG = strErrLOG & "■ " & Format(Now, "yyyy/MM/dd HH:mm:ss") & " =================================" & ControlChars.NewLine
       strErrLOG = strErrLOG & ex.Message.ToString & ControlChars.NewLine & ControlChars.NewLine
       clsLog.gsub_addLog(".\delLogC_Error.log", strErrLOG, "shift-jis")
+      Exit Sub
     End Try
 
     Try

@@ -97,10 +97,12 @@ Public Class clsGetDataSQLite
   End Function
 
   ''' <summary>
-  ''' Runs one statement in its own transaction and rolls it back on error; failures only raise a
-  ''' message box, so the caller cannot tell whether the statement took effect.
+  ''' Runs one statement in its own transaction and rolls it back on error; failures raise a message
+  ''' box, and blnSuccess tells the caller whether the statement was committed.
   ''' </summary>
-  Public Sub gsub_repSQLite(ByVal strSQL As String)
+  Public Sub gsub_repSQLite(ByVal strSQL As String, Optional ByRef blnSuccess As Boolean = False)
+    '成功フラグをOFF'
+    blnSuccess = False
     'コネクトオブジェクト'
     Using cn As New SQLiteConnection("Version=3;Data Source=" & g_strDBN & ";New=True;Compress=True;")
       Try
@@ -115,6 +117,8 @@ Public Class clsGetDataSQLite
             End Using
             '成功時コミット'
             tr.Commit()
+            '成功フラグをON'
+            blnSuccess = True
           Catch ex As Exception
             MsgBox(ex.Message.ToString)
             tr.Rollback()
