@@ -55,15 +55,43 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub OneLockRowLeavesTheListEmptyAndLogsItsMessage()
-        For Each held In {Name & "| 重複起動につき処理中断", "ログ削除処理| 他の作業中につき処理中断"}
+    Public Sub AnyLockRowLeavesTheListEmptyLogsItsMessageAndStays()
+        For Each held In {Name & "| 重複起動につき処理中断", "ログ削除処理| 他の作業中につき処理中断", "ログ削除処理|" & Name & "| 他の作業中につき処理中断"}
+            Dim rowsHeld = held.Split("|"c).Reverse().Skip(1).Reverse()
             FreshDb(TestDir)
-            Exec(TestDb, "INSERT INTO ACTIVEFLG VALUES (@p0)", held.Split("|"c)(0))
+            For Each r In rowsHeld
+                Exec(TestDb, "INSERT INTO ACTIVEFLG VALUES (@p0)", r)
+            Next
             Using f = Open(A)
                 Assert.Equal("|||", Row(f, 0))
             End Using
-            Assert.Matches("^■ .* =+\r\n" & held.Split("|"c)(1) & "\r\n\r\n$", ErrorLog(TestDir))
+            Assert.Matches("^■ .* =+\r\n" & held.Split("|"c).Last() & "\r\n\r\n$", ErrorLog(TestDir))
+            Assert.Equal(rowsHeld, Rows(TestDb, "SELECT * FROM ACTIVEFLG"))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub ALockThatCannotBeReadOrTakenLeavesTheListEmpty()
+        Exec(TestDb, "INSERT INTO DELLOG VALUES (@p0, @p1, @p2, @p3)", A)
+        ' Another program holds a write lock: the read works, the insert fails.
+        Using other As New SQLite.SQLiteConnection("Data Source=" & TestDb), answers As New Answers("OK", "OK")
+            other.Open()
+            Using cmd As New SQLite.SQLiteCommand("BEGIN IMMEDIATE", other)
+                cmd.ExecuteNonQuery()
+            End Using
+            Using f = Open()
+                Assert.Equal("|||", Row(f, 0))
+                other.Close()
+            End Using
+            Assert.Equal(1, answers.Seen.Count)
+        End Using
+        Exec(TestDb, "DROP TABLE ACTIVEFLG")
+        Using answers As New Answers("OK", "OK"), f = Open()
+            Assert.Equal("|||", Row(f, 0))
+            f.Dispose()
+            Assert.Equal(1, answers.Seen.Count)
+        End Using
+        Assert.Equal(1, ErrorLog(TestDir).Split("■"c).Length - 1)
     End Sub
 
     <Fact>
@@ -175,6 +203,8 @@ Public Class EditorTests
             Dim answers As New Answers("OK")
             Menu(f, "登録EToolStripMenuItem")
             Assert.Equal({"対象期間の値が不正です。"}, answers.Seen)
+            Assert.False(f.IsDisposed)
+            Assert.Equal("x|週|*.txt|/b", Row(f, 1))
         End Using
         Assert.Equal({"/a|5|2|*.log", "/b|2|3|*.txt"}, Saved())
     End Sub

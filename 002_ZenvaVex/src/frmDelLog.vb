@@ -9,8 +9,12 @@ Public Class frmDelLog
     ''' ***************************************************************************
     Private Sub frmDelLog_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         Dim cds As New clsGetDataSQLite
-        ' This releases the flag inserted by Form1_Load. It runs on every disposal, whichever path
-        ' Load took. A row left behind makes the next start stop at the one-row check in Load.
+        ' This releases the flag that Form1_Load inserted. Where Load stopped before inserting it,
+        ' the row belongs to another instance or job and stays. A row left behind makes the next
+        ' start stop at the lock check in Load.
+        If Not m_blnActive Then
+            Return
+        End If
         cds.gsub_repSQLite("DELETE FROM ACTIVEFLG WHERE PROGRAMNAME = '" & mcst_strProgramName & "'")
         Return
     End Sub
@@ -40,9 +44,9 @@ Public Class frmDelLog
             dtsValue = ErrProc.gfnc_odsGetData("SELECT PROGRAMNAME FROM ACTIVEFLG", False)
 
             Try
-                ' Only exactly one row counts as a lock. Zero rows, or more than one, fall through
-                ' to inserting this program's name.
-                If dtsValue.Tables(0).Rows.Count = 1 Then
+                ' Any row counts as a lock. Only an empty table falls through to inserting this
+                ' program's name.
+                If dtsValue.Tables(0).Rows.Count >= 1 Then
                     'ACTIVEフラグに値がある場合
                     Select Case dtsValue.Tables(0).Rows(0)(0).ToString().Trim()
                         Case mcst_strProgramName
@@ -69,7 +73,11 @@ Public Class frmDelLog
                     End Select
                 Else
                     'ACTIVEフラグに値がない場合、自分自身でSQLite起動中にする
-                    ErrProc.gsub_repSQLite("INSERT INTO ACTIVEFLG VALUES ('" & mcst_strProgramName & "')")
+                    ErrProc.gsub_repSQLite("INSERT INTO ACTIVEFLG VALUES ('" & mcst_strProgramName & "')", m_blnActive)
+                    ' A failed insert has been shown already; without the lock the list stays empty.
+                    If Not m_blnActive Then
+                        Return
+                    End If
                 End If
 
             Catch ex As Exception
@@ -79,6 +87,7 @@ Public Class frmDelLog
                 otRtn = otRtn & vbCrLf
                 '取得した内容をログ出力
                 cplg.gsub_addLog(".\delLogC_Error.log", otRtn, "shift-jis")
+                Return
             End Try
 
         Catch ex As Exception
@@ -88,6 +97,7 @@ Public Class frmDelLog
             otRtn = otRtn & vbCrLf
             '取得した内容をログ出力
             cplg.gsub_addLog(".\delLogC_Error.log", otRtn, "shift-jis")
+            Return
         End Try
 
         'ログ設定期間を取得
@@ -679,7 +689,7 @@ Public Class frmDelLog
     ''' <機能>  ログ設定を登録する
     ''' <返値>  なし
     ''' ***************************************************************************
-    Private Sub msub_setValue()
+    Private Sub msub_setValue(ByRef blnSuccess As Boolean)
         Dim intIndex As Integer
         Dim cds As New clsGetDataSQLite
 
@@ -710,10 +720,11 @@ Public Class frmDelLog
                         'ログ設定登録
 
                         txn.Commit()
+                        blnSuccess = True
 
                     Catch ex As Exception
-                        ' A failed insert or delete is shown to the user, and nothing from this
-                        ' save is kept.
+                        ' A failed insert or delete is shown to the user, nothing from this save
+                        ' is kept, and blnSuccess stays False.
                         MsgBox(ex.Message.ToString())
                         txn.Rollback()
                     End Try
@@ -797,10 +808,12 @@ Public Class frmDelLog
     ''' <返値>  なし
     ''' ***************************************************************************
     Private Sub 登録EToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles 登録EToolStripMenuItem.Click
-        msub_setValue()
-        ' Close runs even when the save failed and was rolled back. The error message box is the
-        ' only notice.
-        Close()
+        Dim blnSuccess As Boolean = False
+        msub_setValue(blnSuccess)
+        ' After a failed, rolled-back save the form stays open with its edits.
+        If blnSuccess Then
+            Close()
+        End If
     End Sub
 
     ''' ***************************************************************************
@@ -941,7 +954,7 @@ Public Class frmDelLog
 
         ' Each later entry moves up one slot, overwriting the deleted one. The last slot then
         ' holds a duplicate until the ReDim below trims it.
-        For intIndex = m_intIndex To m_intValueCNT - 1
+        For intIndex = m_intIndex + VScrollBar1.Value To m_intValueCNT - 1
             m_strPath(intIndex) = m_strPath(intIndex + 1)
             m_strValue(intIndex) = m_strValue(intIndex + 1)
             m_strUnit(intIndex) = m_strUnit(intIndex + 1)
@@ -1099,6 +1112,10 @@ Public Class frmDelLog
     ''' upper bound.
     ''' </summary>
     Private m_intValueCNT As Integer
+    ''' <summary>
+    ''' True once Form1_Load has inserted this program's row into ACTIVEFLG.
+    ''' </summary>
+    Private m_blnActive As Boolean
     Private m_strPath() As String = New String(0) {}
     Private m_strValue() As String = New String(0) {}
     Private m_strUnit() As String = New String(0) {}
