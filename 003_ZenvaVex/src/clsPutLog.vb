@@ -100,6 +100,8 @@ Public Class clsPutLog
                 Catch ex As Exception
                     MsgBox(ex.Message.ToString(), MsgBoxStyle.Critical, mcst_strProgramName)
                 Finally
+                    ' The writer has closed it already, unless the encoding lookup failed first.
+                    objFileStream.Close()
                     objFileStream = Nothing
                 End Try
             Catch ex As Exception
