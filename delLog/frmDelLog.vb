@@ -9,25 +9,24 @@ Public Class frmDelLog
     ''' ***************************************************************************
     Private Sub frmDelLog_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
         Dim cds As New clsGetDataSQLite
-        ' This releases the flag that Form1_Load inserted. Where Load stopped before inserting it,
-        ' the row belongs to another instance or job and stays. A row left behind makes the next
-        ' start stop at the lock check in Load.
+        ' This releases the flag that frmDelLog_Load inserted. Where Load stopped before inserting
+        ' it, the row belongs to another instance or job and stays. A row left behind makes the
+        ' next start stop at the lock check in Load.
         If Not m_blnActive Then
             Return
         End If
         cds.gsub_repSQLite("DELETE FROM ACTIVEFLG WHERE PROGRAMNAME = '" & mcst_strProgramName & "'")
-        Return
     End Sub
 
     ''' ***************************************************************************
-    ''' <名称>  Form1_Load()
+    ''' <名称>  frmDelLog_Load()
     ''' <機能>  画面初期表示を行う
     ''' <返値>  なし
     ''' ***************************************************************************
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        Dim ErrProc As New clsGetDataSQLite
-        Dim cplg As New clsPutLog()
-        Dim otRtn As String = ""
+    Private Sub frmDelLog_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        Dim cds As New clsGetDataSQLite
+        Dim clsLog As New clsPutLog()
+        Dim strErrLOG As String = ""
 
         Dim dtsValue As DataSet
         Dim intIndex As Integer
@@ -41,7 +40,7 @@ Public Class frmDelLog
         g_strDBN = My.Application.Info.DirectoryPath & "\delLog.db"
 
         Try
-            dtsValue = ErrProc.gfnc_odsGetData("SELECT PROGRAMNAME FROM ACTIVEFLG", False)
+            dtsValue = cds.gfnc_odsGetData("SELECT PROGRAMNAME FROM ACTIVEFLG", False)
 
             Try
                 ' Any row counts as a lock. Only an empty table falls through to inserting this
@@ -51,29 +50,29 @@ Public Class frmDelLog
                     Select Case dtsValue.Tables(0).Rows(0)(0).ToString().Trim()
                         Case mcst_strProgramName
                             'ACTIVEフラグに自分自身の値がある場合は、重複起動でエラー終了
-                            otRtn = otRtn & "■ " & Format(Now(), "yyyy/MM/dd HH:mm:ss") & " ================================="
-                            otRtn = otRtn & vbCrLf
-                            otRtn = otRtn & " 重複起動につき処理中断" & vbCrLf
-                            otRtn = otRtn & vbCrLf
+                            strErrLOG = strErrLOG & "■ " & Format(Now(), "yyyy/MM/dd HH:mm:ss") & " ================================="
+                            strErrLOG = strErrLOG & vbCrLf
+                            strErrLOG = strErrLOG & " 重複起動につき処理中断" & vbCrLf
+                            strErrLOG = strErrLOG & vbCrLf
                             '取得した内容をログ出力
-                            cplg.gsub_addLog(".\delLogC_Error.log", otRtn, "shift-jis")
+                            clsLog.gsub_addLog(".\delLogC_Error.log", strErrLOG, "shift-jis")
                             ' Return leaves Load before the settings are read, so the list stays
                             ' empty. The errors go to a log relative to the working directory, not
                             ' to the screen.
                             Return
                         Case Else
                             'ACTIVEフラグに自分自身以外の値がある場合は、重複起動でエラー終了
-                            otRtn = otRtn & "■ " & Format(Now(), "yyyy/MM/dd HH:mm:ss") & " ================================="
-                            otRtn = otRtn & vbCrLf
-                            otRtn = otRtn & " 他の作業中につき処理中断" & vbCrLf
-                            otRtn = otRtn & vbCrLf
+                            strErrLOG = strErrLOG & "■ " & Format(Now(), "yyyy/MM/dd HH:mm:ss") & " ================================="
+                            strErrLOG = strErrLOG & vbCrLf
+                            strErrLOG = strErrLOG & " 他の作業中につき処理中断" & vbCrLf
+                            strErrLOG = strErrLOG & vbCrLf
                             '取得した内容をログ出力
-                            cplg.gsub_addLog(".\delLogC_Error.log", otRtn, "shift-jis")
+                            clsLog.gsub_addLog(".\delLogC_Error.log", strErrLOG, "shift-jis")
                             Return
                     End Select
                 Else
                     'ACTIVEフラグに値がない場合、自分自身でSQLite起動中にする
-                    ErrProc.gsub_repSQLite("INSERT INTO ACTIVEFLG VALUES ('" & mcst_strProgramName & "')", m_blnActive)
+                    cds.gsub_repSQLite("INSERT INTO ACTIVEFLG VALUES ('" & mcst_strProgramName & "')", m_blnActive)
                     ' A failed insert has been shown already; without the lock the list stays empty.
                     If Not m_blnActive Then
                         Return
@@ -81,39 +80,39 @@ Public Class frmDelLog
                 End If
 
             Catch ex As Exception
-                otRtn = otRtn & "■ " & Format(Now(), "yyyy/MM/dd HH:mm:ss") & " ================================="
-                otRtn = otRtn & vbCrLf
-                otRtn = otRtn & ex.Message.ToString() & vbCrLf
-                otRtn = otRtn & vbCrLf
+                strErrLOG = strErrLOG & "■ " & Format(Now(), "yyyy/MM/dd HH:mm:ss") & " ================================="
+                strErrLOG = strErrLOG & vbCrLf
+                strErrLOG = strErrLOG & ex.Message.ToString() & vbCrLf
+                strErrLOG = strErrLOG & vbCrLf
                 '取得した内容をログ出力
-                cplg.gsub_addLog(".\delLogC_Error.log", otRtn, "shift-jis")
+                clsLog.gsub_addLog(".\delLogC_Error.log", strErrLOG, "shift-jis")
                 Return
             End Try
 
         Catch ex As Exception
-            otRtn = otRtn & "■ " & Format(Now(), "yyyy/MM/dd HH:mm:ss") & " ================================="
-            otRtn = otRtn & vbCrLf
-            otRtn = otRtn & ex.Message.ToString() & vbCrLf
-            otRtn = otRtn & vbCrLf
+            strErrLOG = strErrLOG & "■ " & Format(Now(), "yyyy/MM/dd HH:mm:ss") & " ================================="
+            strErrLOG = strErrLOG & vbCrLf
+            strErrLOG = strErrLOG & ex.Message.ToString() & vbCrLf
+            strErrLOG = strErrLOG & vbCrLf
             '取得した内容をログ出力
-            cplg.gsub_addLog(".\delLogC_Error.log", otRtn, "shift-jis")
+            clsLog.gsub_addLog(".\delLogC_Error.log", strErrLOG, "shift-jis")
             Return
         End Try
 
         'ログ設定期間を取得
         m_intIndex = 0
 
-        dtsValue = ErrProc.gfnc_odsGetData(mfnc_sqlGetData, False)
+        dtsValue = cds.gfnc_odsGetData(mfnc_sqlGetData, False)
 
         ' m_intValueCNT holds the highest array index, not the row count. Three rows give 2,
         ' and the arrays get bounds 0 to 2. No rows give -1, so the first entry added goes to
         ' slot 0.
         m_intValueCNT = dtsValue.Tables(0).Rows.Count - 1
         If dtsValue.Tables(0).Rows.Count > 0 Then
-            ReDim m_strPath(CInt(m_intValueCNT))
-            ReDim m_strValue(CInt(m_intValueCNT))
-            ReDim m_strUnit(CInt(m_intValueCNT))
-            ReDim m_strWild(CInt(m_intValueCNT))
+            ReDim m_strPath(m_intValueCNT)
+            ReDim m_strValue(m_intValueCNT)
+            ReDim m_strUnit(m_intValueCNT)
+            ReDim m_strWild(m_intValueCNT)
 
             For intIndex = 0 To m_intValueCNT
                 m_strPath(intIndex) = dtsValue.Tables(0).Rows(intIndex)(0).ToString()
@@ -261,22 +260,22 @@ Public Class frmDelLog
     ''' <返値>  String SQL文
     ''' ***************************************************************************
     Private Function mfnc_sqlGetData() As String
-        Dim otRtn As String = ""
+        Dim strRetSQL As String = ""
 
-        ' The column order PATH, INTERVAL, UNITNAME, WILDCARD is read by position in Form1_Load.
+        ' The column order PATH, INTERVAL, UNITNAME, WILDCARD is read by position in frmDelLog_Load.
         ' The inner join on UNIT skips DELLOG rows without a matching unit, and a save deletes the
         ' whole table. Rows come back sorted by path, not in entry order.
-        otRtn = otRtn & "SELECT   D.PATH" & vbCrLf
-        otRtn = otRtn & "        ,D.INTERVAL" & vbCrLf
-        otRtn = otRtn & "        ,U.UNITNAME" & vbCrLf
-        otRtn = otRtn & "        ,D.WILDCARD" & vbCrLf
-        otRtn = otRtn & "FROM     DELLOG D" & vbCrLf
-        otRtn = otRtn & "        ,UNIT   U" & vbCrLf
-        otRtn = otRtn & "WHERE    D.UNIT = U.UNIT" & vbCrLf
-        otRtn = otRtn & "ORDER BY D.PATH"
+        strRetSQL = strRetSQL & "SELECT   D.PATH" & vbCrLf
+        strRetSQL = strRetSQL & "        ,D.INTERVAL" & vbCrLf
+        strRetSQL = strRetSQL & "        ,U.UNITNAME" & vbCrLf
+        strRetSQL = strRetSQL & "        ,D.WILDCARD" & vbCrLf
+        strRetSQL = strRetSQL & "FROM     DELLOG D" & vbCrLf
+        strRetSQL = strRetSQL & "        ,UNIT   U" & vbCrLf
+        strRetSQL = strRetSQL & "WHERE    D.UNIT = U.UNIT" & vbCrLf
+        strRetSQL = strRetSQL & "ORDER BY D.PATH"
 
 
-        mfnc_sqlGetData = otRtn
+        mfnc_sqlGetData = strRetSQL
     End Function
 
     ''' ***************************************************************************
@@ -309,7 +308,6 @@ Public Class frmDelLog
                 lblUnit15.Click
 
         Dim strName As String = ""
-        Dim strIndex As String = ""
 
         Dim intTopBase As Integer
         Dim colColor As Color
@@ -318,7 +316,6 @@ Public Class frmDelLog
         ' Every handled label name ends in a two-digit row number, so lblWild07 gives 7. A name
         ' without that suffix makes CInt throw.
         strName = sender.name
-        strIndex = Mid(strName, 1, strName.Length - 2)
         intIndex = CInt(Mid(strName, strName.Length - 1, 2))
 
         ' Clicks on empty rows past the last entry are ignored, and the selection stays. With 5
@@ -489,7 +486,7 @@ Public Class frmDelLog
 
         ' This keeps the array's upper bound equal to m_intValueCNT before the write. It changes
         ' nothing when the size already matches.
-        ReDim Preserve m_strValue(CInt(m_intValueCNT))
+        ReDim Preserve m_strValue(m_intValueCNT)
 
         m_strValue(m_intIndex + VScrollBar1.Value) = strValue
 
@@ -557,7 +554,7 @@ Public Class frmDelLog
         End If
 
         ' This keeps the pattern array's upper bound equal to m_intValueCNT before the write.
-        ReDim Preserve m_strWild(CInt(m_intValueCNT))
+        ReDim Preserve m_strWild(m_intValueCNT)
 
         m_strWild(m_intIndex + VScrollBar1.Value) = strValue
 
@@ -613,7 +610,7 @@ Public Class frmDelLog
         End If
 
         ' This keeps the unit array's upper bound equal to m_intValueCNT before the write.
-        ReDim Preserve m_strUnit(CInt(m_intValueCNT))
+        ReDim Preserve m_strUnit(m_intValueCNT)
 
         m_strUnit(m_intIndex + VScrollBar1.Value) = strValue
 
@@ -691,19 +688,18 @@ Public Class frmDelLog
     ''' ***************************************************************************
     Private Sub msub_setValue(ByRef blnSuccess As Boolean)
         Dim intIndex As Integer
-        Dim cds As New clsGetDataSQLite
 
-        Using cn_def As New SQLiteConnection(
+        Using cn As New SQLiteConnection(
             "Version=3;Data Source=" & g_strDBN & ";New=True;Compress=True;")
             Try
-                cn_def.Open()
+                cn.Open()
                 ' The whole table is deleted and rewritten inside one transaction. If any insert
                 ' throws, for example on a non-numeric period, everything rolls back and DELLOG
                 ' keeps its previous contents.
-                Using txn As SQLiteTransaction = cn_def.BeginTransaction()
+                Using txn As SQLiteTransaction = cn.BeginTransaction()
                     Try
                         'ログ設定削除
-                        Using cmd As New SQLiteCommand(mfnc_sqlDelete, cn_def)
+                        Using cmd As New SQLiteCommand(mfnc_sqlDelete, cn)
                             cmd.Transaction = txn
                             cmd.ExecuteNonQuery()
                         End Using
@@ -711,7 +707,7 @@ Public Class frmDelLog
                         ' The bound is inclusive, because m_intValueCNT is the last index and not
                         ' a count.
                         For intIndex = 0 To m_intValueCNT
-                            Using cmd As New SQLiteCommand(mfnc_sqlInsert(intIndex), cn_def)
+                            Using cmd As New SQLiteCommand(mfnc_sqlInsert(intIndex), cn)
                                 cmd.Transaction = txn
                                 cmd.ExecuteNonQuery()
                             End Using
@@ -735,7 +731,7 @@ Public Class frmDelLog
                 Try
                     ' The Using block would also close the connection. This explicit Close only
                     ' adds a message if closing fails.
-                    cn_def.Close()
+                    cn.Close()
                 Catch ex As Exception
                     MsgBox(ex.Message.ToString())
                 End Try
@@ -750,11 +746,11 @@ Public Class frmDelLog
     ''' <返値>  String SQL文生成
     ''' ***************************************************************************
     Private Function mfnc_sqlDelete() As String
-        Dim otRtn As String = ""
+        Dim strRetSQL As String = ""
 
-        otRtn = otRtn & "DELETE FROM DELLOG"
+        strRetSQL = strRetSQL & "DELETE FROM DELLOG"
 
-        mfnc_sqlDelete = otRtn
+        mfnc_sqlDelete = strRetSQL
 
     End Function
 
@@ -764,24 +760,24 @@ Public Class frmDelLog
     ''' <返値>  String SQL文生成
     ''' ***************************************************************************
     Private Function mfnc_sqlInsert(ByVal intIndex As Integer) As String
-        Dim sqlRtn As String = ""
+        Dim strUnitCode As String = ""
         Dim strSQL As String
 
         ' These codes follow the item order of ddlUnit and ddlAddUnit (0 to 5). Any other text
-        ' leaves sqlRtn empty, the statement does not parse, and the save rolls back.
+        ' leaves strUnitCode empty, the statement does not parse, and the save rolls back.
         Select Case m_strUnit(intIndex).Trim()
             Case "分"
-                sqlRtn = "0"
+                strUnitCode = "0"
             Case "時間"
-                sqlRtn = "1"
+                strUnitCode = "1"
             Case "日"
-                sqlRtn = "2"
+                strUnitCode = "2"
             Case "週"
-                sqlRtn = "3"
+                strUnitCode = "3"
             Case "月"
-                sqlRtn = "4"
+                strUnitCode = "4"
             Case "年"
-                sqlRtn = "5"
+                strUnitCode = "5"
         End Select
 
         '対象期間は数値以外をSQLに含めない
@@ -795,7 +791,7 @@ Public Class frmDelLog
         strSQL = strSQL & "INSERT INTO DELLOG VALUES ("
         strSQL = strSQL & " '" & m_strPath(intIndex).Trim().Replace("'", "''") & "'"
         strSQL = strSQL & ", " & m_strValue(intIndex).Trim() & " "
-        strSQL = strSQL & ", " & sqlRtn & " "
+        strSQL = strSQL & ", " & strUnitCode & " "
         strSQL = strSQL & ",'" & m_strWild(intIndex).Trim().Replace("'", "''") & "')"
 
         mfnc_sqlInsert = strSQL
@@ -844,10 +840,10 @@ Public Class frmDelLog
         ' re-sorted until the next load.
         m_intValueCNT = m_intValueCNT + 1
 
-        ReDim Preserve m_strPath(CInt(m_intValueCNT))
-        ReDim Preserve m_strValue(CInt(m_intValueCNT))
-        ReDim Preserve m_strUnit(CInt(m_intValueCNT))
-        ReDim Preserve m_strWild(CInt(m_intValueCNT))
+        ReDim Preserve m_strPath(m_intValueCNT)
+        ReDim Preserve m_strValue(m_intValueCNT)
+        ReDim Preserve m_strUnit(m_intValueCNT)
+        ReDim Preserve m_strWild(m_intValueCNT)
 
         m_strPath(m_intValueCNT) = lblAddPath.Text.Trim()
         m_strValue(m_intValueCNT) = txtAddValue.Text.Trim()
@@ -1054,10 +1050,10 @@ Public Class frmDelLog
 
         ' The count drops by one, and ReDim Preserve drops the duplicated last slot.
         m_intValueCNT = m_intValueCNT - 1
-        ReDim Preserve m_strPath(CInt(m_intValueCNT))
-        ReDim Preserve m_strValue(CInt(m_intValueCNT))
-        ReDim Preserve m_strUnit(CInt(m_intValueCNT))
-        ReDim Preserve m_strWild(CInt(m_intValueCNT))
+        ReDim Preserve m_strPath(m_intValueCNT)
+        ReDim Preserve m_strValue(m_intValueCNT)
+        ReDim Preserve m_strUnit(m_intValueCNT)
+        ReDim Preserve m_strWild(m_intValueCNT)
 
         ' After a delete the selection always returns to visible row 0.
         m_intIndex = 0
@@ -1113,7 +1109,7 @@ Public Class frmDelLog
     ''' </summary>
     Private m_intValueCNT As Integer
     ''' <summary>
-    ''' True once Form1_Load has inserted this program's row into ACTIVEFLG.
+    ''' True once frmDelLog_Load has inserted this program's row into ACTIVEFLG.
     ''' </summary>
     Private m_blnActive As Boolean
     Private m_strPath() As String = New String(0) {}

@@ -1,5 +1,5 @@
 ''' <summary>
-''' The database path shared by frmDelLog and clsGetDataSQLite; Form1_Load sets it.
+''' The database path shared by frmDelLog and clsGetDataSQLite; frmDelLog_Load sets it.
 ''' </summary>
 Module modDelLog
     Public g_strDBN As String
