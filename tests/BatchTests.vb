@@ -1,4 +1,4 @@
-''' <summary>The batch delLogC.exe (B1 to B3), run as users run it, in a scratch folder of its own.</summary>
+''' <summary>The batch delLogC.exe, run as users run it, in a scratch folder of its own.</summary>
 Public Class BatchTests
     Implements IDisposable
     Private ReadOnly mDir As String = NewBatchDir()
@@ -13,7 +13,7 @@ Public Class BatchTests
     End Sub
 
     <Fact>
-    Public Sub B1_DeletesOnlyMatchingFilesOlderThanTheInterval()
+    Public Sub DeletesOnlyMatchingFilesOlderThanTheInterval()
         Dim oldLog = OldFile(Path.Combine(mDir, "logs"), "old.log", Now.AddDays(-10))
         Dim newLog = OldFile(Path.Combine(mDir, "logs"), "new.log", Now)
         Dim oldTxt = OldFile(Path.Combine(mDir, "logs"), "old.txt", Now.AddDays(-10))
@@ -29,7 +29,7 @@ Public Class BatchTests
     End Sub
 
     <Fact>
-    Public Sub B2_ItsOwnLockRowStopsTheRunAndStays()
+    Public Sub ItsOwnLockRowStopsTheRunAndStays()
         Dim oldLog = OldFile(Path.Combine(mDir, "logs"), "old.log", Now.AddDays(-10))
         AddRow("logs", "3", "2", "*.log")
         Exec(mDb, "INSERT INTO ACTIVEFLG VALUES (@p0)", "ログ削除処理")
@@ -42,7 +42,7 @@ Public Class BatchTests
     End Sub
 
     <Fact>
-    Public Sub B3_ErrorsAreLoggedAndTheLockIsReleased()
+    Public Sub ErrorsAreLoggedAndTheLockIsReleased()
         ' Rows run by path: a fails while deleting, b still runs, c has a non-numeric interval and
         ' ends the loop, so d is skipped.
         AddRow("a", "99999", "5", "*.log")

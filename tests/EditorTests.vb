@@ -1,6 +1,6 @@
 Imports System.Drawing
 
-''' <summary>The settings editor (G1 to G9), in-process through frmDelLog's own controls and menu items.</summary>
+''' <summary>The settings editor, in-process through frmDelLog's own controls and menu items.</summary>
 Public Class EditorTests
     Private Const Name As String = "ログ削除設定 Ver.1.0.0"
     Private ReadOnly A As String() = {"/a", "5", "2", "*.log"}
@@ -43,7 +43,7 @@ Public Class EditorTests
     End Function
 
     <Fact>
-    Public Sub G1_StartListsTheEntriesByPathAndTakesTheLock()
+    Public Sub StartListsTheEntriesByPathAndTakesTheLock()
         Using f = Open(B, A)
             Assert.Equal(Name, f.Text)
             Assert.Equal("5|日|*.log|/a", Row(f, 0))
@@ -95,7 +95,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub G2_ClickingARowSelectsItAndEmptyRowsAreIgnored()
+    Public Sub ClickingARowSelectsItAndEmptyRowsAreIgnored()
         Using f = Open(A, B)
             ClickLabel(f, "lblUnit01")
             ClickLabel(f, "lblWild05")
@@ -110,7 +110,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub G3_EditsOfTheSelectedRowShowAndAreSaved()
+    Public Sub EditsOfTheSelectedRowShowAndAreSaved()
         Using f = Open(A, B)
             ClickLabel(f, "lblPath01")
             Ctl(f, "txtValue").Text = " 7 "
@@ -127,7 +127,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub G4_AddPutsTheEntryInTheNextFreeRow()
+    Public Sub AddPutsTheEntryInTheNextFreeRow()
         Using f = Open(A)
             AddEntry(f, TestDir, "3", 0, "*.tmp")
 
@@ -164,7 +164,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub G5_DeleteAsksThenMovesLaterEntriesUp()
+    Public Sub DeleteAsksThenMovesLaterEntriesUp()
         Using f = Open(A, B, C)
             ClickLabel(f, "lblPath01")
             Dim answers As New Answers("No", "Yes")
@@ -179,7 +179,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub G6_SaveWritesUnitCodesClosesAndTheBatchReadsIt()
+    Public Sub SaveWritesUnitCodesClosesAndTheBatchReadsIt()
         Dim dir = NewBatchDir()
         Dim oldLog = OldFile(Path.Combine(dir, "logs"), "old.log", Now.AddDays(-10))
         Dim units = Enumerable.Range(0, 6).Select(Function(u) {"/u" & u, "1", u.ToString(), "*"})
@@ -210,7 +210,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub G7_QuitClosesWithoutSavingAndReleasesTheLock()
+    Public Sub QuitClosesWithoutSavingAndReleasesTheLock()
         Using f = Open(A)
             Ctl(f, "txtValue").Text = "9"
             Menu(f, "終了QToolStripMenuItem")
@@ -222,7 +222,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub G9_VersionShowsFrmAboutAsADialogThatOKCloses()
+    Public Sub VersionShowsFrmAboutAsADialogThatOKCloses()
         Using f = Open()
             Dim answers As New Answers("OK")
             Menu(f, "バージョン情報AToolStripMenuItem")

@@ -1,6 +1,6 @@
-''' <summary>The shared classes as the editor carries them: clsPutLog (L1) and clsGetDataSQLite (L2).</summary>
+''' <summary>The shared classes as the editor carries them: clsPutLog and clsGetDataSQLite.</summary>
 Public Class SharedClassTests
-    Private ReadOnly mLog As String = Path.Combine(TestDir, "L1.log")
+    Private ReadOnly mLog As String = Path.Combine(TestDir, "clsPutLog.log")
 
     Public Sub New()
         FreshDb(TestDir)
@@ -9,7 +9,7 @@ Public Class SharedClassTests
     End Sub
 
     <Fact>
-    Public Sub L1_PutOverwritesAddAppendsAndStrLogReadsTheWhole()
+    Public Sub PutOverwritesAddAppendsAndStrLogReadsTheWhole()
         Dim log As New clsPutLog()
         log.gsub_putLog(mLog, "■ 一行目" & vbCrLf)
         log.gsub_putLog(mLog, "■ 上書き" & vbCrLf)
@@ -20,7 +20,7 @@ Public Class SharedClassTests
     End Sub
 
     <Fact>
-    Public Sub L1_FailuresShowAMessageAndThrowNothing()
+    Public Sub FailuresShowAMessageAndThrowNothing()
         Dim log As New clsPutLog()
         Dim answers As New Answers("OK", "OK")
 
@@ -32,25 +32,25 @@ Public Class SharedClassTests
     End Sub
 
     <Fact>
-    Public Sub L2_StatementsQueriesAndCounts()
+    Public Sub StatementsQueriesAndCounts()
         Dim sql As New clsGetDataSQLite()
         Dim ok As Boolean
-        sql.gsub_repSQLite("INSERT INTO ACTIVEFLG VALUES ('L2')")
+        sql.gsub_repSQLite("INSERT INTO ACTIVEFLG VALUES ('other job')")
 
         Dim ds = sql.gfnc_odsGetData("SELECT PROGRAMNAME FROM ACTIVEFLG", ok)
 
         Assert.True(ok)
-        Assert.Equal("L2", ds.Tables(0).Rows(0)(0))
+        Assert.Equal("other job", ds.Tables(0).Rows(0)(0))
         Assert.Equal(6L, sql.gfnc_lngDataCNT("SELECT * FROM UNIT"))
     End Sub
 
     <Fact>
-    Public Sub L2_AFailingStatementIsRolledBackAndAFailingQueryReported()
+    Public Sub AFailingStatementIsRolledBackAndAFailingQueryReported()
         Dim sql As New clsGetDataSQLite()
         Dim ok As Boolean = True
         Dim answers As New Answers("OK", "OK")
 
-        sql.gsub_repSQLite("INSERT INTO ACTIVEFLG VALUES ('L2'); INSERT INTO NOSUCH VALUES (1)")
+        sql.gsub_repSQLite("INSERT INTO ACTIVEFLG VALUES ('other job'); INSERT INTO NOSUCH VALUES (1)")
         Dim ds = sql.gfnc_odsGetData("SELECT * FROM NOSUCH", ok)
 
         Assert.Empty(Rows(TestDb, "SELECT * FROM ACTIVEFLG"))
